@@ -78,14 +78,14 @@ Public Class Form1
 
         Dim size As Integer
         If userFile.Exists Then
-            Dim sr As New StreamReader(userFileName, True)
-            ' The file is expected to hold one size level from 0 to 5, as written by mainScale. If
-            ' it has several lines, the last one wins. A non-numeric line makes CInt throw.
-            While sr.Peek() <> -1
-                size = CInt(sr.ReadLine())
-                f = step_f ^ size
-            End While
-            sr.Close()
+            Using sr As New StreamReader(userFileName, True)
+                ' The file is expected to hold one size level from 0 to 5, as written by mainScale.
+                ' If it has several lines, the last one wins. A non-numeric line makes CInt throw.
+                While sr.Peek() <> -1
+                    size = CInt(sr.ReadLine())
+                    f = step_f ^ size
+                End While
+            End Using
             mainScale(f, size)
         End If
 
@@ -142,25 +142,29 @@ Public Class Form1
                     styledata(t) = r.ReadByte
                 Next
                 r.Close()
+                ' The first track's length is read big-endian from bytes 19 to 21, and 22 is added.
+                ' This assumes a 14-byte file header followed by one track chunk header of 8 bytes.
+                ' So idx is where the first track ends, and everything from there on is kept as
+                ' trailing data. For example, bytes 00 10 00 give 4096 + 22 = 4118.
+                Dim idx As Integer = 65536 * styledata(19) + 256 * styledata(20) + styledata(21) + 22
+                Dim extradata(styledata.Length - idx - 1) As Byte
+                For g As Integer = idx To styledata.Length - 1
+                    extradata(g - idx) = styledata(g)
+                Next
+                extra = extradata
             Catch
-                ' On a read failure the handler returns silently, and the combos keep their
-                ' previous values.
+                ' On a read failure, or a track length that the file doesn't hold, no style is left
+                ' to save, and the combos keep their previous values.
+                seq = Nothing
+                MessageBox.Show("Opening error")
                 Exit Sub
             End Try
-            ' The first track's length is read big-endian from bytes 19 to 21, and 22 is added.
-            ' This assumes a 14-byte file header followed by one track chunk header of 8 bytes. So
-            ' idx is where the first track ends, and everything from there on is kept as trailing
-            ' data. For example, bytes 00 10 00 give 4096 + 22 = 4118.
-            Dim idx As Integer = 65536 * styledata(19) + 256 * styledata(20) + styledata(21) + 22
-            Dim extradata(styledata.Length - idx - 1) As Byte
-            For g As Integer = idx To styledata.Length - 1
-                extradata(g - idx) = styledata(g)
-            Next
-            extra = extradata
             Try
                 seq = MidiSequence.Import(fname)
                 div = seq.Division
             Catch
+                seq = Nothing
+                MessageBox.Show("Opening error")
                 Exit Sub
             End Try
             ' 500000 microseconds per quarter note equals 120 BPM. This is the default when the
@@ -275,6 +279,7 @@ Public Class Form1
     End Sub
 
     Private Sub SaveStyleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveStyleToolStripMenuItem.Click
+        If seq Is Nothing Then Exit Sub
         SaveFileDialog1.Title = "Save Style File"
         SaveFileDialog1.FileName = fname
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
@@ -316,23 +321,24 @@ Public Class Form1
                         End Try
                         out_trk.Events.Add(tmp)
                     End If
-                    part_tempo_findes = True
+                    part_tempo_findes = Array.IndexOf(stylepart_names, parti) <> -1
                 Else
                     Dim e3 As MidiEvent = e2
                     e3.DeltaTime = e2.DeltaTime
                     ' Events pass through unchanged unless they are a Tempo that directly follows
-                    ' a marker. The flag is cleared after every non-marker event, so only the
-                    ' event right after a marker can be replaced.
+                    ' a part marker. The flag is cleared after every non-marker event, so only the
+                    ' event right after a part marker can be replaced.
                     If Not TypeOf e3 Is Tempo Or parti = String.Empty Or Not part_tempo_findes Then
                         out_trk.Events.Add(e3)
                     Else
-                        Dim sty_tempo As Double = 5952.375 * getStatus(parti) / orgtempos(Array.IndexOf(stylepart_names, parti))
+                        ' The picked tempo over the part's original one scales this Tempo.
+                        Dim sty_tempo As Double = 60000000 / getStatus(parti) / orgtempos(Array.IndexOf(stylepart_names, parti))
                         Dim t As Tempo = CType(e3, Tempo)
-                        Dim tmp As New Tempo(0, 500000)
+                        Dim tmp As New Tempo(e3.DeltaTime, 500000)
                         Try
-                            ' If the quotient overflows CInt, the exception is swallowed and the
+                            ' If the product is out of range, the exception is swallowed and the
                             ' inserted Tempo keeps its 500000 value.
-                            tmp.Value = CInt(sty_tempo * 60000000 / t.Value)
+                            tmp.Value = CInt(sty_tempo * t.Value)
                         Catch
                         End Try
                         out_trk.Events.Add(tmp)
@@ -368,8 +374,9 @@ Public Class Form1
     End Sub
 
     Public Function getStatus(ByVal part As String) As Integer
-        ' Part names without a case fall back to 120. A combo with nothing selected returns -1.
-        getStatus = 120
+        ' Part names without a case keep their original tempo. A combo with nothing selected
+        ' returns -1.
+        getStatus = CInt(60000000 / orgtempos(Array.IndexOf(stylepart_names, part)))
         Select Case part
             Case "Main A"
                 getStatus = Combobox2.SelectedIndex

@@ -8,11 +8,12 @@ Public Class Form1Tests
     Private ReadOnly style As String = Path.Combine(appData, "test.sty")
     Private frm As Form1
 
-    ' A style: global tempo 120; Main A, whose Tempo comes after a NoteOn and so is not its own;
-    ' Main B at 80 after a control change; then a trailing chunk.
-    Private ReadOnly original() As Byte = StyleFile(Hex("00 FF 51 03 07 A1 20"), Marker("SFF1"), Hex("00 F0 05 7E 7F 09 01 F7"),
+    ' A style: global tempo 120 right after a marker that is not a part; Main A, whose Tempo comes
+    ' after a NoteOn and so is not its own; Main B at 80, its Tempo right after its marker; then a
+    ' trailing chunk.
+    Private ReadOnly original() As Byte = StyleFile(Marker("SFF1"), Hex("00 FF 51 03 07 A1 20 00 F0 05 7E 7F 09 01 F7"),
         Marker("Main A"), Hex("00 90 3C 64 60 80 3C 40 00 FF 51 03 0F 42 40"),
-        Marker("Main B"), Hex("00 B0 07 64 00 FF 51 03 0B 71 B0 00 90 3C 64 60 80 3C 40 00 FF 2F 00"))
+        Marker("Main B"), Hex("10 FF 51 03 0B 71 B0 00 B0 07 64 00 90 3C 64 60 80 3C 40 00 FF 2F 00"))
 
     Public Sub New()
         ' Mono takes ApplicationData from XDG_CONFIG_HOME.
@@ -34,7 +35,7 @@ Public Class Form1Tests
     End Sub
 
     ' Answers the dialogs that the next click opens, in order; each answer gets the dialog's form.
-    Private Shared Sub Answer(ByVal ParamArray answers() As Action(Of Form))
+    Private Shared Function Answer(ByVal ParamArray answers() As Action(Of Form)) As Timer
         Dim queue As New Queue(Of Action(Of Form))(answers)
         Dim answered As New List(Of Form)
         Dim t As New Timer With {.Interval = 100}
@@ -47,7 +48,8 @@ Public Class Form1Tests
                                d.BeginInvoke(queue.Dequeue(), d)
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     Private Shared ReadOnly Accept As Action(Of Form) = Sub(d) CType(d.AcceptButton, Button).PerformClick()
 
@@ -66,6 +68,11 @@ Public Class Form1Tests
                End Sub)
         item.PerformClick()
         Return dialog
+    End Function
+
+    ' The text of Mono's message box.
+    Private Shared Function MessageText(ByVal d As Form) As String
+        Return CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
     End Function
 
     Private Function PartCombos() As IEnumerable(Of ComboBox)
@@ -143,12 +150,22 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub OpenStyle_ShowsEachPartsTempo()
+    Public Sub OpenStyle_ShowsEachPartsTempoAndTellsOfAFileThatIsNoStyle()
         Start()
         Open()
         Assert.Equal(120, frm.Combobox2.SelectedIndex)
         Assert.Equal(80, frm.Combobox4.SelectedIndex)
         Assert.All(PartCombos().Except({frm.Combobox4}), Sub(c) Assert.Equal(120, c.SelectedIndex))
+
+        File.WriteAllText(style, "not a style")
+        Dim message As String = Nothing
+        Answer(Accept, Sub(d)
+                           message = MessageText(d)
+                           Accept(d)
+                       End Sub)
+        frm.OpenStyleToolStripMenuItem.PerformClick()
+        Assert.Equal("Opening error", message)
+        Assert.Equal(80, frm.Combobox4.SelectedIndex)
     End Sub
 
     <Fact>
@@ -173,9 +190,10 @@ Public Class Form1Tests
         Answer(Accept, Accept)
         frm.SaveStyleToolStripMenuItem.PerformClick()
 
-        Dim expected() As Byte = StyleFile(Hex("00 FF 51 03 07 A1 20"), Marker("SFF1"), Hex("00 F0 05 7E 7F 09 01 F7"),
+        ' Main B's own Tempo keeps its delta time and takes the picked tempo too.
+        Dim expected() As Byte = StyleFile(Marker("SFF1"), Hex("00 FF 51 03 07 A1 20 00 F0 05 7E 7F 09 01 F7"),
             Marker("Main A"), Hex("00 FF 51 03 09 27 C0"), Hex("00 90 3C 64 60 80 3C 40 00 FF 51 03 0F 42 40"),
-            Marker("Main B"), Hex("00 FF 51 03 0A 2C 2B"), Hex("00 B0 07 64 00 FF 51 03 0B 71 B0 00 90 3C 64 60 80 3C 40 00 FF 2F 00"))
+            Marker("Main B"), Hex("00 FF 51 03 0A 2C 2B"), Hex("10 FF 51 03 0A 2C 2B 00 B0 07 64 00 90 3C 64 60 80 3C 40 00 FF 2F 00"))
         Assert.Equal(expected, File.ReadAllBytes(style))
 
         Start()
@@ -185,14 +203,24 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub SaveStyle_WithAnEmptyOrZeroPartNamesThePartAndWritesNothing()
+    Public Sub SaveStyle_BeforeAnOpenOrWithAnEmptyOrZeroPartWritesNothing()
         Start()
+        ' Before an Open there is no style to save, so no save dialog opens.
+        Dim unopened As String = Path.Combine(appData, "unopened.sty")
+        Dim pending As Timer = Answer(Sub(d)
+                                          CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.SaveFileDialog1), ComboBox).Text = unopened
+                                          Accept(d)
+                                      End Sub)
+        frm.SaveStyleToolStripMenuItem.PerformClick()
+        pending.Stop()
+        Assert.False(File.Exists(unopened))
+
         Open()
         For Each bad As ComboBox In {frm.Combobox2, frm.Combobox4}
             bad.SelectedIndex = If(bad Is frm.Combobox2, -1, 0)
             Dim message As String = Nothing
             Answer(Accept, Accept, Sub(d)
-                                       message = CStr(d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
+                                       message = MessageText(d)
                                        Accept(d)
                                    End Sub)
             frm.SaveStyleToolStripMenuItem.PerformClick()
