@@ -152,17 +152,11 @@ Public Class Form1
                     extradata(g - idx) = styledata(g)
                 Next
                 extra = extradata
-            Catch
-                ' On a read failure, or a track length that the file doesn't hold, no style is left
-                ' to save, and the combos keep their previous values.
-                seq = Nothing
-                MessageBox.Show("Opening error")
-                Exit Sub
-            End Try
-            Try
                 seq = MidiSequence.Import(fname)
                 div = seq.Division
             Catch
+                ' On a read failure, a track length that the file doesn't hold or a failed import,
+                ' no style is left to save, and the combos keep their previous values.
                 seq = Nothing
                 MessageBox.Show("Opening error")
                 Exit Sub
