@@ -293,15 +293,15 @@ Public Class Form1
                     Dim m As Marker = CType(e2, Marker)
 
                     out_trk.Events.Add(m)
-                    parti = CType(m, TextMetaMidiEvent).Text
+                    parti = m.Text
 
                     ' After each known part marker, a new Tempo at delta 0 is inserted carrying
                     ' the selected BPM.
-                    If Array.IndexOf(stylepart_names, CType(m, TextMetaMidiEvent).Text) <> -1 Then
+                    If Array.IndexOf(stylepart_names, m.Text) <> -1 Then
                         Try
-                            statq = getStatus(CType(m, TextMetaMidiEvent).Text)
+                            statq = getStatus(m.Text)
                         Catch
-                            MessageBox.Show("Invalid selection. Please correct the selection in " & CType(m, TextMetaMidiEvent).Text)
+                            MessageBox.Show("Invalid selection. Please correct the selection in " & m.Text)
                             Exit Sub
                         End Try
                         Dim tmp As New Tempo(0, 500000)
@@ -310,25 +310,23 @@ Public Class Form1
                             ' message is shown and the save stops before anything is written.
                             tmp.Value = CInt(60000000 / statq)
                         Catch
-                            MessageBox.Show("Invalid selection. Please correct the selection in " & CType(m, TextMetaMidiEvent).Text)
+                            MessageBox.Show("Invalid selection. Please correct the selection in " & m.Text)
                             Exit Sub
                         End Try
                         out_trk.Events.Add(tmp)
                     End If
                     part_tempo_findes = Array.IndexOf(stylepart_names, parti) <> -1
                 Else
-                    Dim e3 As MidiEvent = e2
-                    e3.DeltaTime = e2.DeltaTime
                     ' Events pass through unchanged unless they are a Tempo that directly follows
                     ' a part marker. The flag is cleared after every non-marker event, so only the
                     ' event right after a part marker can be replaced.
-                    If Not TypeOf e3 Is Tempo Or parti = String.Empty Or Not part_tempo_findes Then
-                        out_trk.Events.Add(e3)
+                    If Not TypeOf e2 Is Tempo Or parti = String.Empty Or Not part_tempo_findes Then
+                        out_trk.Events.Add(e2)
                     Else
                         ' The picked tempo over the part's original one scales this Tempo.
                         Dim sty_tempo As Double = 60000000 / getStatus(parti) / orgtempos(Array.IndexOf(stylepart_names, parti))
-                        Dim t As Tempo = CType(e3, Tempo)
-                        Dim tmp As New Tempo(e3.DeltaTime, 500000)
+                        Dim t As Tempo = CType(e2, Tempo)
+                        Dim tmp As New Tempo(e2.DeltaTime, 500000)
                         Try
                             ' If the product is out of range, the exception is swallowed and the
                             ' inserted Tempo keeps its 500000 value.

@@ -13,7 +13,8 @@ Public Class MidiEvent
 
 End Class
 
-Public Class TextMetaMidiEvent
+' Marker meta event (FF 06).
+Public Class Marker
     Inherits MidiEvent
 
     Friend Sub New(ByVal inner As NAudio.Midi.TextEvent, ByVal deltaTime As Long)
@@ -25,16 +26,6 @@ Public Class TextMetaMidiEvent
             Return CType(Inner, NAudio.Midi.TextEvent).Text
         End Get
     End Property
-
-End Class
-
-' Marker meta event (FF 06).
-Public Class Marker
-    Inherits TextMetaMidiEvent
-
-    Friend Sub New(ByVal inner As NAudio.Midi.TextEvent, ByVal deltaTime As Long)
-        MyBase.New(inner, deltaTime)
-    End Sub
 
 End Class
 
