@@ -285,7 +285,7 @@ Public Class Form1
 
             trk = seq.GetTracks()(0)
             Dim parti As String = String.Empty
-            Dim part_tempo_findes As Boolean = False
+            Dim part_tempo_found As Boolean = False
             Dim statq As Integer
             For i As Integer = 0 To trk.Events.Count - 1
                 Dim e2 As MidiEvent = trk.Events.Item(i)
@@ -315,12 +315,12 @@ Public Class Form1
                         End Try
                         out_trk.Events.Add(tmp)
                     End If
-                    part_tempo_findes = Array.IndexOf(stylepart_names, parti) <> -1
+                    part_tempo_found = Array.IndexOf(stylepart_names, parti) <> -1
                 Else
                     ' Events pass through unchanged unless they are a Tempo that directly follows
                     ' a part marker. The flag is cleared after every non-marker event, so only the
                     ' event right after a part marker can be replaced.
-                    If Not TypeOf e2 Is Tempo Or parti = String.Empty Or Not part_tempo_findes Then
+                    If Not TypeOf e2 Is Tempo Or parti = String.Empty Or Not part_tempo_found Then
                         out_trk.Events.Add(e2)
                     Else
                         ' The picked tempo over the part's original one scales this Tempo.
@@ -335,7 +335,7 @@ Public Class Form1
                         End Try
                         out_trk.Events.Add(tmp)
                     End If
-                    part_tempo_findes = False
+                    part_tempo_found = False
                 End If
             Next
             ' A track has to end with an End Of Track event, so one is added only when the source
