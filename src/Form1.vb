@@ -294,10 +294,11 @@ Public Class Form1
 
                     out_trk.Events.Add(m)
                     parti = m.Text
+                    part_tempo_found = Array.IndexOf(stylepart_names, parti) <> -1
 
                     ' After each known part marker, a new Tempo at delta 0 is inserted carrying
                     ' the selected BPM.
-                    If Array.IndexOf(stylepart_names, m.Text) <> -1 Then
+                    If part_tempo_found Then
                         Try
                             statq = getStatus(m.Text)
                         Catch
@@ -315,7 +316,6 @@ Public Class Form1
                         End Try
                         out_trk.Events.Add(tmp)
                     End If
-                    part_tempo_found = Array.IndexOf(stylepart_names, parti) <> -1
                 Else
                     ' Events pass through unchanged unless they are a Tempo that directly follows
                     ' a part marker. The flag is cleared after every non-marker event, so only the
